@@ -1,0 +1,59 @@
+Partial Class newMainFrm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ToolStripContainer1 As System.Windows.Forms.ToolStripContainer
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents t_preview As System.Windows.Forms.ToolStripButton
+    Friend WithEvents FL As System.Windows.Forms.FlowLayoutPanel
+    Friend WithEvents LinkLabel1 As System.Windows.Forms.LinkLabel
+    Friend WithEvents dgvResult As System.Windows.Forms.DataGridView
+    Friend WithEvents EditColumnsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents m_preview As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents BuyNowToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents AboutToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents m_quick As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents m_copy As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents m_move As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents m_delete As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents m_removefromthelist As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents m_openfile As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents m_opencontaining As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem7 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents m_copypath As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents m_markall As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents m_none As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents m_invertmark As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem9 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents m_markselected As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents m_unmarkselected As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents t_unmarkselected As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents c_menu As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents c_quick As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem11 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents c_copy As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents c_move As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents c_delete As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem12 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents c_removefromthelist As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem13 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents c_openfile As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents c_opencontaining As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents c_none As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents c_invertmark As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents c_markallduplicates As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem15 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents c_markselected As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents c_unmarkselected As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Sel As System.Windows.Forms.DataGridViewCheckBoxColumn
+    Friend WithEvents FileName As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Extension As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents FileSize As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents LastModified As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Similarity As System.Windows.Forms.DataGridViewTextBoxColumn
+
+End Class
