@@ -33,6 +33,41 @@ Module Tag
             Public index As Integer
         End Structure
 
+        '-- reads the ASF Header Object; a file that does not start with one throws
+        Public Sub New(ByVal filename As String)
+            hdrGUID = New Guid("75B22630-668E-11CF-A6D9-00AA0062CE6C")
+            contentGUID = New Guid("75B22633-668E-11CF-A6D9-00AA0062CE6C")
+            extendedContentGUID = New Guid("D2D0A440-E307-11D2-97F0-00A0C95EA850")
+            attrs = New Hashtable
+            attrValues = New ArrayList
+            stream = New FileStream(filename, FileMode.Open, FileAccess.Read, FileShare.Read)
+            br = New BinaryReader(stream)
+            Try
+                If (New Guid(br.ReadBytes(16)) <> hdrGUID) Then
+                    Throw New Exception("Not an ASF file: " & filename)
+                End If
+                ' Header size (QWORD), number of header objects (DWORD), two reserved bytes.
+                br.ReadInt64()
+                Dim numberOfObjects As Integer = br.ReadInt32()
+                br.ReadBytes(2)
+                ' Each object is a GUID, its size (counting these 24 bytes), then its body.
+                For i As Integer = 0 To numberOfObjects - 1
+                    Dim objectGUID As New Guid(br.ReadBytes(16))
+                    Dim nextObject As Long = stream.Position - 16 + br.ReadInt64()
+                    If (objectGUID = contentGUID) Then
+                        processContentBlock()
+                    ElseIf (objectGUID = extendedContentGUID) Then
+                        processExtendedContentBlock()
+                    End If
+                    stream.Seek(nextObject, SeekOrigin.Begin)
+                Next i
+                album = getStringAttribute("WM/AlbumTitle")
+                genre = getStringAttribute("WM/Genre")
+            Finally
+                br.Close()
+            End Try
+        End Sub
+
         '-- reads a Unicode string (UTF-16)
         Private Function readUnicodeString(ByVal len As Short) As String
             Dim ch(len - 2) As Char
