@@ -14,6 +14,8 @@ Partial Public Class newMainFrm
         On Error Resume Next
         ' ShowDialog blocks, so settings load only after the splash screen is closed.
         SplashScreen1.ShowDialog()
+        ' Mono enables the forms that a dialog disabled only when it closes, and the splash hides.
+        Me.Enabled = True
         dgvResult.DefaultCellStyle.ForeColor = Color.DarkSlateGray
         If File.Exists(Application.StartupPath & "\settings.ini") Then
             Dim i As Integer
