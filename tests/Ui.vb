@@ -130,6 +130,11 @@ Public Module Ui
         Next
     End Function
 
+    ''' <summary>Clicks a link label's link, as the mouse would.</summary>
+    Public Sub ClickLink(ByVal link As LinkLabel)
+        GetType(LinkLabel).GetMethod("OnLinkClicked", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(link, {New LinkLabelLinkClickedEventArgs(link.Links(0))})
+    End Sub
+
     ''' <summary>Pumps the UI until done holds; fails after a while.</summary>
     Public Sub WaitFor(ByVal done As Func(Of Boolean), Optional ByVal what As String = "the UI")
         Dim until As Date = Now.AddSeconds(30)

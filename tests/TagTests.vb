@@ -1,0 +1,32 @@
+Imports Mp3FindDuplicate
+
+Public Class TagTests
+    Private Function Read(ByVal file As String) As Tag.AudioFile
+        Return New Tag.AudioFile(file, True, True, True, True)
+    End Function
+
+    <Fact>
+    Public Sub Mp3TagsLengthAndBitRate()
+        Dim mp3 = Read(Path.Combine(Data, "song.mp3"))
+        Assert.Equal({"Yesterday Once More", "The Carpenters", "Now and Then", "Pop"}, {mp3.Title, mp3.Artist, mp3.Album, mp3.Genre})
+        Assert.Equal({"00:02", "2", "128"}, {mp3.Length, CStr(mp3.TotalSeconds), CStr(mp3.Bitrate)})
+        Assert.False(mp3.AnyError)
+    End Sub
+
+    <Fact>
+    Public Sub WmaTagsLengthAndBitRate()
+        Dim wma = Read(Path.Combine(Data, "song.wma"))
+        Assert.Equal({"Moon River", "Audrey Hepburn", "Breakfast at Tiffany's", "Soundtrack"}, {wma.Title, wma.Artist, wma.Album, wma.Genre})
+        Assert.Equal({"00:03", "3", "64"}, {wma.Length, CStr(wma.TotalSeconds), CStr(wma.Bitrate)})
+        Assert.False(wma.AnyError)
+    End Sub
+
+    <Fact>
+    Public Sub WmaThatIsNotAsfIsFlaggedWithEmptyFields()
+        Dim dir = Folder()
+        File.Copy(Path.Combine(Data, "song.mp3"), Path.Combine(dir, "fake.wma"))
+        Dim wma = Read(Path.Combine(dir, "fake.wma"))
+        Assert.True(wma.AnyError)
+        Assert.Equal({"", "", "", "", ""}, {wma.Title, wma.Artist, wma.Album, wma.Genre, wma.Length})
+    End Sub
+End Class
