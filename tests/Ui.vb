@@ -20,6 +20,7 @@ Public Module Ui
     Private ReadOnly pending As New List(Of Func(Of Form, Boolean))
     Private ReadOnly uiThread As Thread = StartUi()
     Private watcher As System.Windows.Forms.Timer
+    Private ReadOnly seen As New Dictionary(Of Form, Date)
 
     Private Function StartUi() As Thread
         Directory.CreateDirectory(Path.Combine(Root, "bin"))
@@ -104,6 +105,11 @@ Public Module Ui
     Private Sub Watch(ByVal sender As Object, ByVal e As EventArgs)
         For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
             If Not f.Visible Then Continue For
+            If f.Modal AndAlso Not seen.ContainsKey(f) Then seen(f) = Now
+            If f.Modal AndAlso Now - seen(f) > TimeSpan.FromSeconds(20) Then
+                Shown.Add("unanswered: " & f.Text)
+                f.BeginInvoke(New Action(AddressOf f.Close))
+            End If
             For Each p In pending.ToList()
                 If p(f) Then
                     pending.Remove(p)
@@ -155,14 +161,18 @@ Public Module Ui
         Return dir
     End Function
 
-    ''' <summary>Ticks the criterion given and no other, then scans the folders.</summary>
-    Public Sub Scan(ByVal frm As newMainFrm, ByVal criterion As CheckBox, ParamArray folders() As String)
+    ''' <summary>Ticks the criterion given and no other, then starts a scan of the folders.</summary>
+    Public Sub StartScan(ByVal frm As newMainFrm, ByVal criterion As CheckBox, ParamArray folders() As String)
         For Each c In {frm.chkFilename, frm.chkArtist, frm.chkTitle, frm.chkAlbumTitle, frm.chkTimeDiff}
             c.Checked = c Is criterion
         Next
         frm.lstFolders.Items.Clear()
         frm.lstFolders.Items.AddRange(folders)
         frm.cmdSearch.PerformClick()
+    End Sub
+
+    Public Sub Scan(ByVal frm As newMainFrm, ByVal criterion As CheckBox, ParamArray folders() As String)
+        StartScan(frm, criterion, folders)
         WaitFor(Function() frm.cmdSearch.Enabled, "the scan")
     End Sub
 
