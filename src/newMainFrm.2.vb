@@ -92,6 +92,8 @@ Partial Public Class newMainFrm
         Next
 
         FL.Controls.Clear()
+        ' The previews are gone, so entering any row of the new result fills them again.
+        lst_selected_grp = 0
         pbar.Value = 0
         DoCancel = False
         cmdSearch.Enabled = False
