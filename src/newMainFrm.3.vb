@@ -324,9 +324,8 @@ Partial Public Class newMainFrm
 
     Private Sub m_opencontaining_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles m_opencontaining.Click, c_opencontaining.Click
         On Error Resume Next
-        ' This keeps the path up to and including the last backslash. A value with no backslash
-        ' gives an empty string.
-        Dim whrPath As String = Mid(dgvResult.SelectedCells(13).Value, 1, InStrRev(dgvResult.SelectedCells(13).Value, "\", , vbBinaryCompare))
+        ' The folder that holds the selected file, whichever separator its path uses.
+        Dim whrPath As String = IO.Path.GetDirectoryName(dgvResult.SelectedCells(13).Value)
         Process.Start(whrPath)
     End Sub
 
