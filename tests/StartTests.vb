@@ -20,4 +20,45 @@ Public Class StartTests
                 Assert.Equal({"/music/a", "/music/b"}, frm.lstFolders.Items.Cast(Of String)())
             End Sub)
     End Sub
+
+    ''' <summary>Runs xdotool with args and returns what it prints.</summary>
+    Private Function Xdo(ByVal args As String) As String
+        Dim info As New ProcessStartInfo("xdotool", args) With {.UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True}
+        Using p = Process.Start(info)
+            Dim output = p.StandardOutput.ReadToEnd()
+            p.WaitForExit()
+            Return output.Trim()
+        End Using
+    End Function
+
+    ''' <summary>The program as the README starts it: the splash, Try It, then File > Close (Ctrl+X).</summary>
+    <Fact>
+    Public Sub ProgramStartsBehindTheSplashAndFileCloseEndsIt()
+        ' Other tests' main windows may be open in this display already.
+        Dim mainWindows = Function() Xdo("search --onlyvisible --name ""^Mp3 Duplicate Finder v1.0$""").Split({vbLf}, StringSplitOptions.RemoveEmptyEntries)
+        Dim others = mainWindows()
+        Dim info As New ProcessStartInfo("mono", "Mp3FindDuplicate.exe") With {.UseShellExecute = False, .WorkingDirectory = AppDomain.CurrentDomain.BaseDirectory}
+        Using program = Process.Start(info)
+            Try
+                Dim tryIt As String = ""
+                Dim until = Now.AddSeconds(30)
+                Do While tryIt = "" AndAlso Now < until
+                    Threading.Thread.Sleep(200)
+                    Assert.Equal(others, mainWindows())
+                    tryIt = Xdo("search --onlyvisible --name ""^Try It$""")
+                Loop
+                Xdo("mousemove --window " & tryIt & " 5 5 click 1")
+                Dim main As String = Nothing
+                Do While main Is Nothing AndAlso Now < until
+                    Threading.Thread.Sleep(200)
+                    main = mainWindows().Except(others).FirstOrDefault()
+                Loop
+                Xdo("key --window " & main & " ctrl+x")
+                Assert.True(program.WaitForExit(10000), "File > Close ends the program")
+                Assert.Equal(0, program.ExitCode)
+            Finally
+                If Not program.HasExited Then program.Kill()
+            End Try
+        End Using
+    End Sub
 End Class
