@@ -8,8 +8,7 @@ Imports Mp3FindDuplicate
 
 ''' <summary>
 ''' Runs the tests on one thread, as the program runs on its UI thread (My.Forms keeps a default
-''' form per thread), answers modal dialogs from a timer on that thread, and stands in for the
-''' desktop's opener (xdg-open) with a script that records what it is handed.
+''' form per thread), and answers modal dialogs from a timer on that thread.
 ''' </summary>
 Public Module Ui
     Public ReadOnly Data As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "data")
@@ -23,11 +22,6 @@ Public Module Ui
     Private ReadOnly seen As New Dictionary(Of Form, Date)
 
     Private Function StartUi() As Thread
-        Directory.CreateDirectory(Path.Combine(Root, "bin"))
-        Dim opener As String = Path.Combine(Root, "bin", "xdg-open")
-        File.WriteAllText(opener, "#!/bin/sh" & vbLf & "echo ""$@"" >> """ & Path.Combine(Root, "opened") & """" & vbLf)
-        Process.Start("chmod", "+x " & opener).WaitForExit()
-        Environment.SetEnvironmentVariable("PATH", Path.Combine(Root, "bin") & ":" & Environment.GetEnvironmentVariable("PATH"))
         Dim t As New Thread(Sub()
                                 For Each a As Action In work.GetConsumingEnumerable()
                                     a()
@@ -179,11 +173,5 @@ Public Module Ui
     ''' <summary>Column col of every row of the grid.</summary>
     Public Function Column(ByVal frm As newMainFrm, ByVal col As Integer) As String()
         Return frm.dgvResult.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells(col).Value)).ToArray()
-    End Function
-
-    ''' <summary>What the desktop's opener has been handed so far.</summary>
-    Public Function Opened() As String
-        Dim log As String = Path.Combine(Root, "opened")
-        Return If(File.Exists(log), File.ReadAllText(log), "")
     End Function
 End Module
