@@ -8,7 +8,7 @@ Public Class FileTests
     ''' </summary>
     Private Function Arrange(ByVal frm As newMainFrm, ByRef dest As String) As String
         Dim src = Folder(Enumerable.Range(1, 51).Select(Function(i) "s" & i.ToString("00") & ".mp3").ToArray())
-        File.Copy(Path.Combine(Data, "song.mp3"), Path.Combine(src, "big.mp3"))
+        Add(src, "song.mp3", "big.mp3")
         Using big As New FileStream(Path.Combine(src, "big.mp3"), FileMode.Append)
             big.Write(New Byte(2 * 1024 * 1024) {}, 0, 2 * 1024 * 1024)
         End Using

@@ -29,9 +29,7 @@ Public Class PreviewTests
         Run(Sub()
                 Dim frm = MainForm()
                 Dim dir = Folder("song.mp3", "song copy.mp3")
-                File.Copy(Path.Combine(Data, "other.mp3"), Path.Combine(dir, "a.mp3"))
-                File.Copy(Path.Combine(Data, "other.mp3"), Path.Combine(dir, "b.mp3"))
-                File.Copy(Path.Combine(Data, "other.mp3"), Path.Combine(dir, "c.mp3"))
+                Add(dir, "other.mp3", "a.mp3", "b.mp3", "c.mp3")
                 For Each again In {False, True}
                     Scan(frm, frm.chkTitle, dir)
                     frm.dgvResult.CurrentCell = Nothing

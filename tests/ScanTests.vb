@@ -6,9 +6,8 @@ Public Class ScanTests
         Run(Sub()
                 Dim frm = MainForm()
                 Dim dir = Folder("song.mp3", "copy of song.mp3")
-                File.Copy(Path.Combine(Data, "other.mp3"), Path.Combine(dir, "other.mp3"))
-                File.Copy(Path.Combine(Data, "song.wma"), Path.Combine(dir, "moon.wma"))
-                File.Copy(Path.Combine(Data, "song.wma"), Path.Combine(dir, "moon river.wma"))
+                Add(dir, "other.mp3", "other.mp3")
+                Add(dir, "song.wma", "moon.wma", "moon river.wma")
                 File.WriteAllText(Path.Combine(dir, "notes.txt"), "not a song")
                 frm.ud_title.Value = 70
                 Scan(frm, frm.chkTitle, dir)
@@ -43,7 +42,7 @@ Public Class ScanTests
         Run(Sub()
                 Dim frm = MainForm()
                 Dim dir = Folder("song.mp3")
-                File.Copy(Path.Combine(Data, "other.mp3"), Path.Combine(dir, "songs.mp3"))
+                Add(dir, "other.mp3", "songs.mp3")
                 Using f = TagLib.File.Create(Path.Combine(dir, "songs.mp3"))
                     f.Tag.Title = "Yesterday Once Mora"
                     f.Tag.Performers = {"The Carpenter"}
@@ -84,7 +83,7 @@ Public Class ScanTests
         Run(Sub()
                 Dim frm = MainForm()
                 Dim dir = Folder("song.mp3", "song copy.mp3")
-                File.Copy(Path.Combine(Data, "other.mp3"), Path.Combine(dir, "other.mp3"))
+                Add(dir, "other.mp3", "other.mp3")
                 Dim missing = Path.Combine(dir, "gone")
                 frm.nudTimeDiff.Text = "abc"
                 Message("Error")

@@ -24,7 +24,7 @@ Public Class TagTests
     <Fact>
     Public Sub WmaThatIsNotAsfIsFlaggedWithEmptyFields()
         Dim dir = Folder()
-        File.Copy(Path.Combine(Data, "song.mp3"), Path.Combine(dir, "fake.wma"))
+        Add(dir, "song.mp3", "fake.wma")
         Dim wma = Read(Path.Combine(dir, "fake.wma"))
         Assert.True(wma.AnyError)
         Assert.Equal({"", "", "", "", ""}, {wma.Title, wma.Artist, wma.Album, wma.Genre, wma.Length})

@@ -149,11 +149,16 @@ Public Module Ui
     Public Function Folder(ParamArray names() As String) As String
         Dim dir As String = Path.Combine(Root, Guid.NewGuid().ToString("N").Substring(0, 8))
         Directory.CreateDirectory(dir)
-        For Each name In names
-            File.Copy(Path.Combine(Data, "song.mp3"), Path.Combine(dir, name))
-        Next
+        Add(dir, "song.mp3", names)
         Return dir
     End Function
+
+    ''' <summary>Copies data/sample into dir under each name.</summary>
+    Public Sub Add(ByVal dir As String, ByVal sample As String, ParamArray names() As String)
+        For Each name In names
+            File.Copy(Path.Combine(Data, sample), Path.Combine(dir, name))
+        Next
+    End Sub
 
     ''' <summary>Ticks the criterion given and no other, then starts a scan of the folders.</summary>
     Public Sub StartScan(ByVal frm As newMainFrm, ByVal criterion As CheckBox, ParamArray folders() As String)
