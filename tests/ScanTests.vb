@@ -29,8 +29,8 @@ Public Class ScanTests
     End Sub
 
     ''' <summary>
-    ''' b.mp3 differs from a.mp3 in one letter of its name and of its title, artist and album, and
-    ''' is 3 s longer: each criterion groups the pair from its threshold on, and not above it.
+    ''' songs.mp3 differs from song.mp3 in one letter of its name and of its title, artist and
+    ''' album, and is 3 s longer: each criterion groups the pair from its threshold on, not above.
     ''' </summary>
     <Theory>
     <InlineData("filename", 80, True), InlineData("filename", 81, False)>
