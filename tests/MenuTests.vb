@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports Mp3FindDuplicate
 
 ''' <summary>The Action menu's path items, Help, and closing.</summary>
@@ -34,9 +33,7 @@ Public Class MenuTests
                 Dim frm = MainForm()
                 Dim forms = Mp3FindDuplicate.My.MyProject.Forms
                 Dim dialogs As Form() = {forms.SplashScreen1, forms.frmEditColumns, forms.frmExport}
-                StartScan(frm, frm.chkTitle, Folder(Enumerable.Range(1, 300).Select(Function(i) i & ".mp3").ToArray()))
-                Dim scan = CType(GetType(newMainFrm).GetField("SearchSim", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(frm), Threading.Thread)
-                WaitFor(Function() frm.lblProgress.Text.StartsWith("Indexing"))
+                Dim scan = LongScan(frm)
                 frm.Close()
                 WaitFor(Function() Not scan.IsAlive)
                 Assert.True(frm.IsDisposed)

@@ -170,6 +170,14 @@ Public Module Ui
         frm.cmdSearch.PerformClick()
     End Sub
 
+    ''' <summary>Starts a scan of 300 copies of one song, long enough to act on; returns its thread once indexing.</summary>
+    Public Function LongScan(ByVal frm As newMainFrm) As Thread
+        StartScan(frm, frm.chkTitle, Folder(Enumerable.Range(1, 300).Select(Function(i) i & ".mp3").ToArray()))
+        Dim scan = CType(GetType(newMainFrm).GetField("SearchSim", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(frm), Thread)
+        WaitFor(Function() frm.lblProgress.Text.StartsWith("Indexing"))
+        Return scan
+    End Function
+
     Public Sub Scan(ByVal frm As newMainFrm, ByVal criterion As CheckBox, ParamArray folders() As String)
         StartScan(frm, criterion, folders)
         WaitFor(Function() frm.cmdSearch.Enabled, "the scan")
