@@ -519,6 +519,7 @@ Partial Class newMainFrm
         '
         Me.Sel.HeaderText = ""
         Me.Sel.Name = "Sel"
+        Me.Sel.ReadOnly = True
         Me.Sel.Resizable = System.Windows.Forms.DataGridViewTriState.[False]
         Me.Sel.TrueValue = "True"
         Me.Sel.Width = 20

@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports Mp3FindDuplicate
 
 Public Class ListTests
@@ -61,11 +60,13 @@ Public Class ListTests
                 Dim dir = Folder("a.mp3", "b.mp3")
                 Add(dir, "song.wma", "c.wma", "d.wma")
                 Scan(frm, frm.chkTitle, dir)
-                Dim click = GetType(DataGridView).GetMethod("OnCellMouseUp", BindingFlags.NonPublic Or BindingFlags.Instance)
-                click.Invoke(frm.dgvResult, {New DataGridViewCellMouseEventArgs(0, 1, 5, 5, New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))})
-                Assert.Equal("-x--", Marks(frm))
-                click.Invoke(frm.dgvResult, {New DataGridViewCellMouseEventArgs(0, 1, 5, 5, New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))})
-                Assert.Equal("----", Marks(frm))
+                ' The real mouse on row 1's mark box, twice.
+                Dim cell = frm.dgvResult.GetCellDisplayRectangle(0, 1, False)
+                Dim box = frm.dgvResult.PointToScreen(New Drawing.Point(cell.X + cell.Width \ 2, cell.Y + cell.Height \ 2))
+                Xdo("mousemove " & box.X & " " & box.Y & " click 1")
+                WaitFor(Function() Marks(frm) = "-x--", "a click to mark row 1")
+                Xdo("click 1")
+                WaitFor(Function() Marks(frm) = "----", "a click to unmark row 1")
                 frm.t_markallduplicates.PerformClick()
                 Assert.Equal("-x-x", Marks(frm))
                 frm.c_invertmark.PerformClick()

@@ -21,16 +21,6 @@ Public Class StartTests
             End Sub)
     End Sub
 
-    ''' <summary>Runs xdotool with args and returns what it prints.</summary>
-    Private Function Xdo(ByVal args As String) As String
-        Dim info As New ProcessStartInfo("xdotool", args) With {.UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True}
-        Using p = Process.Start(info)
-            Dim output = p.StandardOutput.ReadToEnd()
-            p.WaitForExit()
-            Return output.Trim()
-        End Using
-    End Function
-
     ''' <summary>The program as the README starts it: the splash, Try It, then File > Close (Ctrl+X).</summary>
     <Fact>
     Public Sub ProgramStartsBehindTheSplashAndFileCloseEndsIt()

@@ -135,6 +135,16 @@ Public Module Ui
         GetType(LinkLabel).GetMethod("OnLinkClicked", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(link, {New LinkLabelLinkClickedEventArgs(link.Links(0))})
     End Sub
 
+    ''' <summary>Runs xdotool with args and returns what it prints.</summary>
+    Public Function Xdo(ByVal args As String) As String
+        Dim info As New ProcessStartInfo("xdotool", args) With {.UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True}
+        Using p = Process.Start(info)
+            Dim output = p.StandardOutput.ReadToEnd()
+            p.WaitForExit()
+            Return output.Trim()
+        End Using
+    End Function
+
     ''' <summary>Pumps the UI until done holds; fails after a while.</summary>
     Public Sub WaitFor(ByVal done As Func(Of Boolean), Optional ByVal what As String = "the UI")
         Dim until As Date = Now.AddSeconds(30)
