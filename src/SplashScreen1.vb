@@ -24,10 +24,10 @@ Public Class SplashScreen1
     End Sub
 
     Private Sub cmd_buy_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmd_buy.Click
-        System.Diagnostics.Process.Start("http://www.tagtools.example/purchase.htm")
+        Process.Start("http://www.tagtools.example/purchase.htm")
     End Sub
 
     Private Sub LinkLabel1_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
-        System.Diagnostics.Process.Start("http://www.tagtools.example")
+        Process.Start("http://www.tagtools.example")
     End Sub
 End Class

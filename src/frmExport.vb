@@ -154,7 +154,7 @@ Public Class frmExport
             Try
                 ' Opens the file with the program registered for its extension; a failure is
                 ' shown, and the dialog still closes.
-                System.Diagnostics.Process.Start(SaveFileDialog1.FileName)
+                Process.Start(SaveFileDialog1.FileName)
             Catch ex As Exception
                 MessageBox.Show(ex.Message, "Error!", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End Try
@@ -188,7 +188,7 @@ Public Class frmExport
             sw.Close()
 
             Try
-                System.Diagnostics.Process.Start(SaveFileDialog1.FileName)
+                Process.Start(SaveFileDialog1.FileName)
             Catch ex As Exception
                 MessageBox.Show(ex.Message, "Error!", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End Try

@@ -30,7 +30,7 @@ Public Class ExportTests
             End Sub)
     End Sub
 
-    ''' <summary>Exports the scan of dir as CSV or HTML with the fields File Name, Artist and Similarity %.</summary>
+    ''' <summary>Exports the scan of dir as CSV or HTML with the fields File Name, Artist and Similarity %; the file is opened, with no error box.</summary>
     Private Function Export(ByVal frm As newMainFrm, ByVal html As Boolean) As String
         Dim target = Path.Combine(Folder(), If(html, "list.html", "list.csv"))
         Dialog("Export result", Sub(f)
@@ -49,10 +49,10 @@ Public Class ExportTests
                                     d.cmdUp.PerformClick()
                                     d.SaveFileDialog1.FileName = target
                                     Dialog("Save As", Sub(s) Press(s, "Save"))
-                                    Message("Error!")
                                     d.cmdExport.PerformClick()
                                 End Sub)
-        frm.m_export.PerformClick()
+        Assert.Equal(target, Opened(Sub() frm.m_export.PerformClick()))
+        Assert.Empty(Shown)
         Return File.ReadAllText(target)
     End Function
 

@@ -35,15 +35,15 @@ Public Class FileTests
     End Function
 
     <Fact>
-    Public Sub CopyRenamesClashesListsFailuresAndKeepsTheTrialLimits()
+    Public Sub CopyRenamesClashesListsFailuresKeepsTheTrialLimitsAndOpensTheDestination()
         Run(Sub()
                 Dim frm = MainForm()
                 Dim dest As String = Nothing
                 Dim src = Arrange(frm, dest)
                 File.Delete(Path.Combine(src, "s02.mp3"))
                 Browse(frm.FolderBrowserDialog1, dest)
-                Dim errors = Confirm("Copying files to...", False)
-                frm.t_copy.PerformClick()
+                Dim errors = Confirm("Copying files to...", True)
+                Assert.Equal(dest, Opened(Sub() frm.t_copy.PerformClick()))
                 Assert.Equal({"1001 big.mp3", "53 s02.mp3", "2001 s51.mp3"}, errors)
                 Assert.True(File.Exists(Path.Combine(dest, "Copy of(0) s01.mp3")))
                 Assert.Equal(50, Directory.GetFiles(dest).Length)

@@ -3,25 +3,32 @@ Imports Mp3FindDuplicate
 ''' <summary>The Action menu's path items, Help, and closing.</summary>
 Public Class MenuTests
     <Fact>
-    Public Sub CopyPathPutsTheSelectedRowsFileOnTheClipboard()
+    Public Sub OpenFileOpenContainingFolderAndCopyPathTakeTheSelectedRowsFile()
         Run(Sub()
                 Dim frm = MainForm()
-                Scan(frm, frm.chkTitle, Folder("a.mp3", "b.mp3", "c.mp3"))
+                Dim dir = Folder("a.mp3", "b.mp3", "c.mp3")
+                Scan(frm, frm.chkTitle, dir)
                 frm.dgvResult.CurrentCell = frm.dgvResult(1, 1)
+                Dim file = Path.Combine(dir, "b.mp3")
+                Assert.Equal(file, Opened(Sub() frm.m_openfile.PerformClick()))
+                Assert.Equal(dir, Opened(Sub() frm.c_opencontaining.PerformClick()))
                 frm.m_copypath.PerformClick()
-                Assert.Equal(CStr(frm.dgvResult(13, 1).Value), Clipboard.GetText())
-                Assert.EndsWith("b.mp3", Clipboard.GetText())
+                Assert.Equal(file, Clipboard.GetText())
             End Sub)
     End Sub
 
     <Fact>
-    Public Sub AboutShowsTheSplashAgainAndItsOkHidesIt()
+    Public Sub AboutShowsTheSplashAgainItsOkHidesItAndBuyNowOpensThePurchasePages()
         Run(Sub()
                 Dim frm = MainForm()
                 Dim splash = Mp3FindDuplicate.My.MyProject.Forms.SplashScreen1
                 frm.AboutToolStripMenuItem.PerformClick()
                 Assert.True(splash.Visible)
                 Assert.Equal("OK", splash.cmd_try.Text)
+                Assert.Equal("http://www.purchase-page.example/purchase.htm", Opened(Sub() frm.BuyNowToolStripMenuItem.PerformClick()))
+                Assert.Equal("http://www.tagtools.example/purchase.htm", Opened(Sub() splash.cmd_buy.PerformClick()))
+                Assert.Equal("http://www.tagtools.example", Opened(Sub() ClickLink(splash.LinkLabel1)))
+                Assert.True(frm.Visible AndAlso splash.Visible, "the program goes on")
                 splash.cmd_try.PerformClick()
                 Assert.False(splash.Visible)
             End Sub)

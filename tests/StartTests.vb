@@ -28,7 +28,7 @@ Public Class StartTests
         Dim mainWindows = Function() Xdo("search --onlyvisible --name ""^Mp3 Duplicate Finder v1.0$""").Split({vbLf}, StringSplitOptions.RemoveEmptyEntries)
         Dim others = mainWindows()
         Dim info As New ProcessStartInfo("mono", "Mp3FindDuplicate.exe") With {.UseShellExecute = False, .WorkingDirectory = AppDomain.CurrentDomain.BaseDirectory}
-        Using program = Process.Start(info)
+        Using program = Diagnostics.Process.Start(info)
             Try
                 Dim tryIt As String = ""
                 Dim until = Now.AddSeconds(30)

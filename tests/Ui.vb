@@ -12,7 +12,9 @@ Imports Mp3FindDuplicate
 ''' </summary>
 Public Module Ui
     Public ReadOnly Data As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "data")
-    Public ReadOnly Root As String = Path.Combine(Path.GetTempPath(), "mp3fd-tests-" & Process.GetCurrentProcess().Id)
+    Public ReadOnly Root As String = Path.Combine(Path.GetTempPath(), "mp3fd-tests-" & Diagnostics.Process.GetCurrentProcess().Id)
+    ''' <summary>Where the xdg-open first on PATH records what the program hands it, a line each.</summary>
+    Private ReadOnly openerLog As String = Opener()
     ''' <summary>The caption and text of each message box answered.</summary>
     Public ReadOnly Shown As New List(Of String)
     Private ReadOnly work As New BlockingCollection(Of Action)
@@ -138,11 +140,29 @@ Public Module Ui
     ''' <summary>Runs xdotool with args and returns what it prints.</summary>
     Public Function Xdo(ByVal args As String) As String
         Dim info As New ProcessStartInfo("xdotool", args) With {.UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True}
-        Using p = Process.Start(info)
+        Using p = Diagnostics.Process.Start(info)
             Dim output = p.StandardOutput.ReadToEnd()
             p.WaitForExit()
             Return output.Trim()
         End Using
+    End Function
+
+    Private Function Opener() As String
+        Dim dir As String = Folder()
+        Dim script As String = Path.Combine(dir, "xdg-open")
+        Dim log As String = Path.Combine(dir, "opened")
+        File.WriteAllText(script, "#!/bin/sh" & vbLf & "echo ""$1"" >> """ & log & """" & vbLf)
+        Diagnostics.Process.Start("chmod", "+x " & script).WaitForExit()
+        Environment.SetEnvironmentVariable("PATH", dir & Path.PathSeparator & Environment.GetEnvironmentVariable("PATH"))
+        Return log
+    End Function
+
+    ''' <summary>Runs act and returns what it handed the desktop's opener.</summary>
+    Public Function Opened(ByVal act As Action) As String
+        File.Delete(openerLog)
+        act()
+        WaitFor(Function() File.Exists(openerLog) AndAlso File.ReadAllText(openerLog).EndsWith(vbLf), "xdg-open")
+        Return File.ReadAllText(openerLog).TrimEnd()
     End Function
 
     ''' <summary>Pumps the UI until done holds; fails after a while.</summary>
