@@ -186,13 +186,14 @@ Partial Public Class newMainFrm
         ProgMax = Math.Max(1, files.Count - 1)
         ' After sorting, identical paths are neighbours, so only adjacent entries are compared,
         ' ignoring case. Removing at i pulls the next entry into position i.
-        Do While i < (files.Count - 2)
+        Do While i < (files.Count - 1)
             If DoCancel = True Then Exit Sub
             File1 = CType(files.Item(i), String)
             File2 = CType(files.Item(i + 1), String)
-            Do While File1.ToLower = File2.ToLower And (i < (files.Count - 2))
+            Do While File1.ToLower = File2.ToLower And (i < (files.Count - 1))
                 If DoCancel = True Then Exit Sub
                 files.RemoveAt(i)
+                If i = files.Count - 1 Then Exit Do
                 File1 = CType(files.Item(i), String)
                 File2 = CType(files.Item(i + 1), String)
             Loop
@@ -444,7 +445,7 @@ Partial Public Class newMainFrm
             For Each fi In dir.GetFiles()
 13:             If DoCancel Then Exit Sub
 7:              Application.DoEvents()
-8:              FileCnt = FileCnt + FileCnt
+8:              FileCnt = FileCnt + 1
 19:             If fi.Extension.ToLower = ".mp3" Or fi.Extension.ToLower = ".wma" Then
 20:                 files.Add(fi.FullName)
 10:                 lblTotal.Text = "Total Files : " & files.Count
@@ -528,7 +529,7 @@ L0:
         End If
         Dim distance As Single = ComputeDistance(string1.Trim, string2.Trim)
         Dim maxLen As Single = Len(string1.Trim)
-        If maxLen < string2.Length Then maxLen = Len(string2.Trim)
+        If maxLen < Len(string2.Trim) Then maxLen = Len(string2.Trim)
         If maxLen = 0.0 Then
             Return 100
         Else

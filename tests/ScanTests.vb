@@ -10,7 +10,8 @@ Public Class ScanTests
                 Add(dir, "song.wma", "moon.wma", "moon river.wma")
                 File.WriteAllText(Path.Combine(dir, "notes.txt"), "not a song")
                 frm.ud_title.Value = 70
-                Scan(frm, frm.chkTitle, dir)
+                ' The folder listed twice gives each file twice; each is scanned once.
+                Scan(frm, frm.chkTitle, dir, dir)
                 Assert.Equal({"---", "100", "---", "100"}, Column(frm, 5))
                 Assert.Equal({"copy of song.mp3", "song.mp3", "moon river.wma", "moon.wma"}, Column(frm, 1))
                 Assert.Equal({"The Carpenters", "Now and Then", "Yesterday Once More", "Pop", "00:02", "128"}, Enumerable.Range(7, 6).Select(Function(c) CStr(frm.dgvResult(c, 1).Value)))
