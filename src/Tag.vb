@@ -401,9 +401,8 @@ Module Tag
         Public Sub New(ByVal filename As String, ByVal checkTitle As Boolean, ByVal checkArtist As Boolean, ByVal checkAlbumTitle As Boolean, ByVal checkTimeDiff As Boolean)
             Dim objchecker As New IO.FileInfo(filename)
             myFullPath = objchecker.FullName
-            ' Only the last extension is dropped, and a file name with no dot makes Substring
-            ' throw.
-            myName = objchecker.Name.Substring(0, objchecker.Name.LastIndexOf("."c))
+            ' Only the last extension is dropped; a file name with no dot is kept whole.
+            myName = IO.Path.GetFileNameWithoutExtension(objchecker.Name)
             myType = objchecker.Extension
             myFileSize = objchecker.Length
             myLastModified = objchecker.LastWriteTime
@@ -421,10 +420,10 @@ Module Tag
                     End Try
 
                     Try
-                        ' A field left Nothing throws here. The empty catch below swallows it, so
-                        ' the fields not yet read keep their defaults.
-                        myTitle = wma.title.ToString
-                        myArtist = wma.artist.ToString
+                        ' A title or artist that the header leaves out stays Nothing, which the
+                        ' getters turn into an empty string.
+                        myTitle = wma.title
+                        myArtist = wma.artist
 
                         myAlbum = wma.album.ToString
                         myGenre = wma.genre.ToString
@@ -482,8 +481,9 @@ Module Tag
                         End With
 
                     Catch ex As Exception
-                        ' MP3 read errors are shown to the user but do not set AnyError.
+                        ' MP3 read errors are shown to the user and flag the file.
                         MsgBox(ex.Message)
+                        myAnyError = True
                     End Try
                 Case Else
                     ' Any extension other than .wma or .mp3 is flagged as an error.

@@ -19,14 +19,21 @@ Public Class TagTests
         Assert.Equal({"Moon River", "Audrey Hepburn", "Breakfast at Tiffany's", "Soundtrack"}, {wma.Title, wma.Artist, wma.Album, wma.Genre})
         Assert.Equal({"00:03", "3", "64"}, {wma.Length, CStr(wma.TotalSeconds), CStr(wma.Bitrate)})
         Assert.False(wma.AnyError)
+        ' Its Content Description gives the title no length.
+        Dim untitled = Read(Path.Combine(Data, "untitled.wma"))
+        Assert.Equal({"", "Audrey Hepburn", "Breakfast at Tiffany's", "Soundtrack"}, {untitled.Title, untitled.Artist, untitled.Album, untitled.Genre})
+        Assert.Equal({"00:03", "3", "64"}, {untitled.Length, CStr(untitled.TotalSeconds), CStr(untitled.Bitrate)})
     End Sub
 
     <Fact>
-    Public Sub WmaThatIsNotAsfIsFlaggedWithEmptyFields()
+    Public Sub WmaThatIsNotAsfAndAFileWithNoExtensionAreFlagged()
         Dim dir = Folder()
-        Add(dir, "song.mp3", "fake.wma")
+        Add(dir, "song.mp3", "fake.wma", "song")
         Dim wma = Read(Path.Combine(dir, "fake.wma"))
         Assert.True(wma.AnyError)
         Assert.Equal({"", "", "", "", ""}, {wma.Title, wma.Artist, wma.Album, wma.Genre, wma.Length})
+        Dim bare = Read(Path.Combine(dir, "song"))
+        Assert.True(bare.AnyError)
+        Assert.Equal("song", bare.Name)
     End Sub
 End Class
