@@ -4,7 +4,10 @@ Public Class Form2
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmd_ok.Click
         ' OK acts only when the caller has set the caption to exactly one of these two strings.
         ' The designer caption "Copy files to..." matches neither, so with it OK does nothing.
-        If Me.Text = "Copying files to..." Then
+        ' With no destination folder nothing is copied or moved.
+        If TextBox1.Text = "" Then
+            MsgBox("Please select destination folder.", MsgBoxStyle.Information, "Error")
+        ElseIf Me.Text = "Copying files to..." Then
             NowCopy()
         ElseIf Me.Text = "Moving files to..." Then
             NowMove()

@@ -20,14 +20,23 @@ Public Class FileTests
 
     ''' <summary>
     ''' Answers Form2 or Form3 with OK, its chk2 (open the destination, or the recycle bin) set to
-    ''' ticked, and returns each error row as its number and file.
+    ''' ticked, and returns each error row as its number and file. With blank, OK is first pressed
+    ''' with the destination cleared.
     ''' </summary>
-    Private Function Confirm(ByVal caption As String, ByVal ticked As Boolean) As List(Of String)
+    Private Function Confirm(ByVal caption As String, ByVal ticked As Boolean, Optional ByVal blank As Boolean = False) As List(Of String)
         Dim errors As New List(Of String)
         Dialog(caption, Sub(f)
                             Dim chk2 = Find(Of CheckBox)(f).First(Function(c) c.Name = "chk2")
                             chk2.Checked = ticked
-                            Find(Of Button)(f).First(Function(b) b.Name = "cmd_ok").PerformClick()
+                            Dim ok = Find(Of Button)(f).First(Function(b) b.Name = "cmd_ok")
+                            If blank Then
+                                Dim box = Find(Of TextBox)(f).First()
+                                Dim folder = box.Text
+                                box.Text = ""
+                                ok.PerformClick()
+                                box.Text = folder
+                            End If
+                            ok.PerformClick()
                             errors.AddRange(Find(Of ListView)(f).First().Items.Cast(Of ListViewItem)().Select(Function(i) i.Text & " " & Path.GetFileName(i.SubItems(2).Text)))
                             f.Close()
                         End Sub)
@@ -42,8 +51,10 @@ Public Class FileTests
                 Dim src = Arrange(frm, dest)
                 File.Delete(Path.Combine(src, "s02.mp3"))
                 Browse(frm.FolderBrowserDialog1, dest)
-                Dim errors = Confirm("Copying files to...", True)
+                Message("Error")
+                Dim errors = Confirm("Copying files to...", True, True)
                 Assert.Equal(dest, Opened(Sub() frm.t_copy.PerformClick()))
+                Assert.Equal({"Error: Please select destination folder."}, Shown)
                 Assert.Equal({"1001 big.mp3", "53 s02.mp3", "2001 s51.mp3"}, errors)
                 Assert.True(File.Exists(Path.Combine(dest, "Copy of(0) s01.mp3")))
                 Assert.Equal(50, Directory.GetFiles(dest).Length)
