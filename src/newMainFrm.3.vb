@@ -325,18 +325,18 @@ Partial Public Class newMainFrm
     Private Sub m_opencontaining_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles m_opencontaining.Click, c_opencontaining.Click
         On Error Resume Next
         ' The folder that holds the selected file, whichever separator its path uses.
-        Dim whrPath As String = IO.Path.GetDirectoryName(dgvResult.SelectedCells(13).Value)
+        Dim whrPath As String = IO.Path.GetDirectoryName(dgvResult.Item(13, dgvResult.SelectedCells(0).RowIndex).Value)
         Process.Start(whrPath)
     End Sub
 
     Private Sub m_openfile_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles m_openfile.Click, c_openfile.Click
         On Error Resume Next
-        Process.Start(dgvResult.SelectedCells(13).Value)
+        Process.Start(dgvResult.Item(13, dgvResult.SelectedCells(0).RowIndex).Value)
 
     End Sub
 
     Private Sub m_copypath_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles m_copypath.Click
         On Error Resume Next
-        My.Computer.Clipboard.SetText(dgvResult.SelectedCells(13).Value)
+        My.Computer.Clipboard.SetText(dgvResult.Item(13, dgvResult.SelectedCells(0).RowIndex).Value)
     End Sub
 End Class
