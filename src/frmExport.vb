@@ -128,7 +128,7 @@ Public Class frmExport
             If result = DialogResult.Cancel Then
                 Exit Sub
             End If
-            Dim sw As New StreamWriter(New FileStream(SaveFileDialog1.FileName, FileMode.Create))
+            Using sw As New StreamWriter(New FileStream(SaveFileDialog1.FileName, FileMode.Create))
 
             For Each cs In lsvColumns.CheckedItems()
                 ColumnsName = ColumnsName & "," & cs.Text
@@ -143,14 +143,14 @@ Public Class frmExport
 
             For Each row In newMainFrm.dgvResult.Rows
                 For Each cs In lsvColumns.CheckedItems()
-                    ColumnsName = ColumnsName & "," & row.Cells(cs.Tag.ToString).Value.ToString
+                    ColumnsName = ColumnsName & "," & ConvertComma(row.Cells(cs.Tag.ToString).Value.ToString)
                 Next
                 ColumnsName = ColumnsName.Substring(1)
                 sw.WriteLine(ColumnsName)
                 ColumnsName = ""
             Next
 
-            sw.Close()
+            End Using
             Try
                 ' Opens the file with the program registered for its extension; a failure is
                 ' shown, and the dialog still closes.
@@ -168,7 +168,7 @@ Public Class frmExport
             If result = DialogResult.Cancel Then
                 Exit Sub
             End If
-            Dim sw As New StreamWriter(New FileStream(SaveFileDialog1.FileName, FileMode.Create))
+            Using sw As New StreamWriter(New FileStream(SaveFileDialog1.FileName, FileMode.Create))
             sw.WriteLine("<HTML><HEAD><TITLE>Found mp3 duplicates</TITLE></HEAD><BODY>")
             sw.WriteLine("<TABLE border=2>")
             sw.WriteLine("<TR>")
@@ -185,7 +185,7 @@ Public Class frmExport
                 sw.WriteLine("</TR>")
             Next
             sw.WriteLine("</BODY></HTML>")
-            sw.Close()
+            End Using
 
             Try
                 Process.Start(SaveFileDialog1.FileName)
@@ -207,6 +207,12 @@ Public Class frmExport
             ' becomes "&lt;", not "&amp;lt;".
             Return Value.Replace("&", "&amp;").Replace("<", "&lt;").Replace(">", "&gt;").Replace("""", "&quot;")
         End If
+    End Function
+
+    Private Function ConvertComma(ByVal Value As String) As String
+        ' A value holding a comma, a quote or a line break is quoted, with its quotes doubled.
+        If Value.IndexOfAny((",""" & vbCrLf).ToCharArray) < 0 Then Return Value
+        Return """" & Value.Replace("""", """""") & """"
     End Function
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click

@@ -60,15 +60,15 @@ Public Class ExportTests
     Public Sub ExportWritesTheChosenColumnsOfEveryRowAsCsvOrHtml()
         Run(Sub()
                 Dim frm = MainForm()
-                Dim dir = Folder("song.mp3", "rock & <roll>.mp3")
+                Dim dir = Folder("song.mp3", "rock, ""&"" <roll>.mp3")
                 Scan(frm, frm.chkTitle, dir)
-                Assert.Equal("File Name,Artist,Similarity %" & vbCrLf & "rock & <roll>.mp3,The Carpenters,---" & vbCrLf & "song.mp3,The Carpenters,100" & vbCrLf,
+                Assert.Equal("File Name,Artist,Similarity %" & vbCrLf & """rock, """"&"""" <roll>.mp3"",The Carpenters,---" & vbCrLf & "song.mp3,The Carpenters,100" & vbCrLf,
                              Export(frm, False).Replace(vbLf, vbCrLf).Replace(vbCr & vbCrLf, vbCrLf))
                 Dim html = Export(frm, True)
                 Dim colour = frm.dgvResult.Rows(0).DefaultCellStyle.BackColor.Name
                 Assert.Contains("<TD>File Name</TD>", html)
                 Assert.Contains("<TR bgcolor=""" & colour & """>", html)
-                Assert.Contains(" <TD>rock &amp; &lt;roll&gt;.mp3</TD> <TD>The Carpenters</TD> <TD>---</TD>", html)
+                Assert.Contains(" <TD>rock, &quot;&amp;&quot; &lt;roll&gt;.mp3</TD> <TD>The Carpenters</TD> <TD>---</TD>", html)
             End Sub)
     End Sub
 
