@@ -1,12 +1,4 @@
 Imports System.Threading
-Imports Tag
-Imports System.ComponentModel
-Imports System.ComponentModel.Design
-Imports System.ComponentModel.Design.Serialization
-Imports System.CodeDom
-Imports System.IO.File
-Imports System.Drawing.Drawing2D
-Imports System.Security.Cryptography
 
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class newMainFrm
