@@ -4,7 +4,7 @@ Option Strict On
 ''' </summary>
 Public Class Preview
     Private myFileName As String
-    Private myRow As String
+    Private myRow As Integer
     Public Event CheckClick(ByVal Row As Integer, ByVal Check As Boolean)
     Public Event PlayClick(ByVal Row As Integer)
     Dim ApiPlay As New ApiVideo
@@ -15,7 +15,7 @@ Public Class Preview
         If cmdPlay.Text = "Play" Then
             ApiPlay.Open(myFileName)
 
-            TrackOffset.Value() = 0
+            TrackOffset.Value = 0
             TrackOffset.Minimum = 0
             ' The track bar works in milliseconds, the same unit as TotalTime and CurrentTime.
             TrackOffset.Maximum = CInt(ApiPlay.TotalTime())
@@ -27,14 +27,14 @@ Public Class Preview
             Timer1.Enabled = True
             TrackOffset.Enabled = True
             cmdPlay.Text = "Pause"
-            RaiseEvent PlayClick(CInt(myRow))
+            RaiseEvent PlayClick(myRow)
 
         ElseIf cmdPlay.Text = "Resume" Then
             ApiPlay.Resume()
             Timer1.Enabled = True
             TrackOffset.Enabled = True
             cmdPlay.Text = "Pause"
-            RaiseEvent PlayClick(CInt(myRow))
+            RaiseEvent PlayClick(myRow)
 
         Else
             ApiPlay.Pause()
@@ -52,14 +52,14 @@ Public Class Preview
         ' Ajoutez une initialisation quelconque après l'appel InitializeComponent().
         myFileName = FileName
         Label1.Text = File_ID
-        myRow = CStr(Row)
+        myRow = Row
         CheckBox1.Checked = Chk
         Label2.Text = "Time: " & TTime
         Me.BackColor = BColor
     End Sub
 
     Private Sub CheckBox1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox1.CheckedChanged
-        RaiseEvent CheckClick(CInt(myRow), CheckBox1.Checked)
+        RaiseEvent CheckClick(myRow, CheckBox1.Checked)
     End Sub
 
     Private Sub cmdStop_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdStop.Click
@@ -76,17 +76,16 @@ Public Class Preview
     ''' Runs every 300 ms while playing to move the thumb and show the elapsed time.
     ''' </summary>
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
-        Dim TotalMilisec As Long = ApiPlay.TotalTime()
-        Dim TotalSec As Long = CLng((TotalMilisec / 1000))
+        Dim TotalSec As Long
         Dim CurPos As Long
         CurPos = ApiPlay.CurrentTime()
         ' A position outside the bar's range puts the thumb back at the start.
         If CurPos >= TrackOffset.Minimum And CurPos <= TrackOffset.Maximum Then
-            TrackOffset.Value() = CInt(CurPos)
+            TrackOffset.Value = CInt(CurPos)
         Else
-            TrackOffset.Value() = TrackOffset.Minimum
+            TrackOffset.Value = TrackOffset.Minimum
         End If
-        TotalSec = CLng((CurPos / 1000))
+        TotalSec = CLng(CurPos / 1000)
         Label2.Text = "Time: " & CStr(Int(TotalSec / 60)).PadLeft(2, "0"c) & ":" & CStr(CInt(TotalSec Mod 60)).PadLeft(2, "0"c)
 
     End Sub

@@ -123,7 +123,6 @@ Module Tag
                         index += 1
                     Case 1 '-- BYTE array
                         valueLength = br.ReadInt16()
-                        ReDim byteArrayValue(valueLength - 1)
                         byteArrayValue = br.ReadBytes(valueLength)
                         v.dataType = 1
                         v.index = index
@@ -165,7 +164,7 @@ Module Tag
                     Case 5 '-- WORD
                         valueLength = br.ReadInt16()
                         Dim wordValue As Short
-                        wordValue = CShort(br.ReadInt16())
+                        wordValue = br.ReadInt16()
                         v.dataType = 5
                         v.index = index
                         attrs.Add(atb, v)
@@ -425,8 +424,8 @@ Module Tag
                         myTitle = wma.title
                         myArtist = wma.artist
 
-                        myAlbum = wma.album.ToString
-                        myGenre = wma.genre.ToString
+                        myAlbum = wma.album
+                        myGenre = wma.genre
 
                         ' A file with no title, artist or album cannot be matched by tags, so it
                         ' is flagged.
@@ -457,8 +456,8 @@ Module Tag
                     Dim mp3ID3 As New UltraID3
                     Try
                         mp3ID3.Read(filename)
-                        myTitle = New String(CType(mp3ID3.Title, Char()))
-                        myArtist = New String(CType(mp3ID3.Artist, Char()))
+                        myTitle = mp3ID3.Title
+                        myArtist = mp3ID3.Artist
 
                         myAlbum = mp3ID3.Album
                         myGenre = mp3ID3.Genre

@@ -2,9 +2,7 @@ Public Class frmEditColumns
 
     Private Sub EditColumns_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         '//Update the visibility of the listview in accordance with the datagridview's
-        Dim strKey As String
         For intCount As Integer = 0 To lsvColumns.Items.Count - 1
-            strKey = lsvColumns.Items(intCount).Tag.ToString
             ' Each item's Tag must match a column name in dgvResult.
             lsvColumns.Items(intCount).Checked = newMainFrm.dgvResult.Columns(lsvColumns.Items(intCount).Tag.ToString).Visible
         Next

@@ -9,11 +9,7 @@ Public Class frmExport
 
         Dim i As Integer
 
-        Dim DataBaseColumnName As String
-
         For i = 0 To lsvColumns.Items.Count - 1
-            DataBaseColumnName = lsvColumns.Items(i).Tag.ToString
-
             ' Each item's Tag must equal a column name in dgvResult, or the lookup fails.
             lsvColumns.Items.Item(i).Checked = newMainFrm.dgvResult.Columns(lsvColumns.Items(i).Tag.ToString).Visible
         Next

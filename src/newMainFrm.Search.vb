@@ -162,7 +162,7 @@ Partial Public Class newMainFrm
     End Sub
 
     Private Sub SearchSimilar()
-        Dim i, j, Comparison, Result, similarity, DupCount As Integer
+        Dim i, j, Comparison, similarity, DupCount As Integer
         Dim File1, File2 As String
         Dim FileIndex, temp, k As Integer
         vStart = Now
@@ -175,7 +175,7 @@ Partial Public Class newMainFrm
             Else
                 ' A missing folder is reported and skipped, and the other folders are still
                 ' scanned.
-                Result = MessageBox.Show("Folder doesnot exist: " & ipFolders(i), "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MessageBox.Show("Folder doesnot exist: " & ipFolders(i), "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If
             ProgVal = i + 1
         Next
@@ -209,11 +209,11 @@ Partial Public Class newMainFrm
         ProgMax = Math.Max(1, FileData.Length - 1)
         ProgVal = 0
         ' This total is taken after repeated paths are removed.
-        TotalFiles = CType(files.Count.ToString, Integer)
+        TotalFiles = files.Count
         ProgText = "Indexing Result, it may take few minutes..."
         For i = 0 To files.Count - 1
             If DoCancel = True Then Exit Sub
-            FileData(i) = New Tag.AudioFile(CType(files(i).ToString, String), checkTitle, checkArtist, checkAlbumTitle, checkTimeDiff)
+            FileData(i) = New Tag.AudioFile(files(i).ToString, checkTitle, checkArtist, checkAlbumTitle, checkTimeDiff)
             If (i Mod 25) = 0 Then
                 ProgVal = i
                 UpdateUI(-1, 0, 0, 0, 0)
