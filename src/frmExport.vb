@@ -23,9 +23,8 @@ Public Class frmExport
                 Exit For
             End If
         Next
-        ' With nothing selected the loop leaves i equal to the item count, so 14 must match the
-        ' number of items in lsvColumns.
-        If i = 14 Then
+        ' With nothing selected the loop leaves i equal to the item count.
+        If i = lsvColumns.Items.Count Then
             Exit Sub
         End If
         Dim tmp As ListViewItem
@@ -47,8 +46,8 @@ Public Class frmExport
                 Exit For
             End If
         Next
-        ' Same rule as in cmdUp_Click: 14 means no item is selected.
-        If i = 14 Then
+        ' Same rule as in cmdUp_Click: the item count means no item is selected.
+        If i = lsvColumns.Items.Count Then
             Exit Sub
         End If
         Dim tmp As ListViewItem
