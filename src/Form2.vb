@@ -1,7 +1,7 @@
 Public Class Form2
 
 
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmd_ok.Click
+    Private Sub cmd_ok_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmd_ok.Click
         ' OK acts only when the caller has set the caption to exactly one of these two strings.
         ' The designer caption "Copy files to..." matches neither, so with it OK does nothing.
         ' With no destination folder nothing is copied or moved.

@@ -76,7 +76,7 @@ Public Class Preview
     ''' Runs every 300 ms while playing to move the thumb and show the elapsed time.
     ''' </summary>
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
-        Dim TotalSec As Long
+        Dim CurSec As Long
         Dim CurPos As Long
         CurPos = ApiPlay.CurrentTime()
         ' A position outside the bar's range puts the thumb back at the start.
@@ -85,8 +85,8 @@ Public Class Preview
         Else
             TrackOffset.Value = TrackOffset.Minimum
         End If
-        TotalSec = CLng(CurPos / 1000)
-        Label2.Text = "Time: " & CStr(Int(TotalSec / 60)).PadLeft(2, "0"c) & ":" & CStr(CInt(TotalSec Mod 60)).PadLeft(2, "0"c)
+        CurSec = CLng(CurPos / 1000)
+        Label2.Text = "Time: " & CStr(Int(CurSec / 60)).PadLeft(2, "0"c) & ":" & CStr(CInt(CurSec Mod 60)).PadLeft(2, "0"c)
 
     End Sub
 

@@ -98,7 +98,7 @@ Module Tag
             Dim dataType As Short
             Dim index As Integer
             Dim booleanValue As Boolean
-            Dim int64Value As Integer
+            Dim int32Value As Integer
             Dim byteArrayValue() As Byte
             Dim longValue As Long
             Dim atb As String
@@ -133,9 +133,9 @@ Module Tag
                         ' For fixed-size types the length word is read only to move past it; the
                         ' width of the value comes from the type code.
                         valueLength = br.ReadInt16()
-                        int64Value = br.ReadInt32()
+                        int32Value = br.ReadInt32()
                         ' A BOOL is stored in four bytes, and any nonzero value counts as True.
-                        If (int64Value = 0) Then
+                        If (int32Value = 0) Then
                             booleanValue = False
                         Else
                             booleanValue = True
@@ -147,11 +147,11 @@ Module Tag
                         index += 1
                     Case 3 '-- DWORD
                         valueLength = br.ReadInt16()
-                        int64Value = br.ReadInt32()
+                        int32Value = br.ReadInt32()
                         v.dataType = 3
                         v.index = index
                         attrs.Add(atb, v)
-                        attrValues.Add(int64Value)
+                        attrValues.Add(int32Value)
                         index += 1
                     Case 4 '-- QWORD
                         valueLength = br.ReadInt16()
@@ -398,15 +398,15 @@ Module Tag
 
 
         Public Sub New(ByVal filename As String, ByVal checkTitle As Boolean, ByVal checkArtist As Boolean, ByVal checkAlbumTitle As Boolean, ByVal checkTimeDiff As Boolean)
-            Dim objchecker As New IO.FileInfo(filename)
-            myFullPath = objchecker.FullName
+            Dim fi As New IO.FileInfo(filename)
+            myFullPath = fi.FullName
             ' Only the last extension is dropped; a file name with no dot is kept whole.
-            myName = IO.Path.GetFileNameWithoutExtension(objchecker.Name)
-            myType = objchecker.Extension
-            myFileSize = objchecker.Length
-            myLastModified = objchecker.LastWriteTime
+            myName = IO.Path.GetFileNameWithoutExtension(fi.Name)
+            myType = fi.Extension
+            myFileSize = fi.Length
+            myLastModified = fi.LastWriteTime
 
-            Select Case LCase(objchecker.Extension)
+            Select Case LCase(fi.Extension)
                 Case ".wma"
                     Dim wma As WMAID3Tag
                     Try

@@ -164,7 +164,7 @@ Partial Public Class newMainFrm
     Private Sub SearchSimilar()
         Dim i, j, Comparison, similarity, DupCount As Integer
         Dim File1, File2 As String
-        Dim FileIndex, temp, k As Integer
+        Dim FileIndex, timeDiff, totalSimilarity As Integer
         vStart = Now
         ProgText = "Please wait. Scanning..."
         ProgMax = ipFolders.Length
@@ -223,7 +223,7 @@ Partial Public Class newMainFrm
         ' the comparison needs.
         files = New ArrayList()
         ProgVal = 0
-        k = 0
+        totalSimilarity = 0
         Comparison = 0
         FileIndex = 0
         ProgText = "Comparing..."
@@ -237,14 +237,14 @@ Partial Public Class newMainFrm
             For j = (i + 1) To FileData.Length - 1
                 If DoCancel = True Then Exit Sub
                 ' Each enabled criterion either rejects the pair with Continue For or adds its
-                ' 0-100 score to k. A pair is listed only if every enabled criterion reaches its
-                ' threshold.
+                ' 0-100 score to totalSimilarity. A pair is listed only if every enabled criterion
+                ' reaches its threshold.
                 If Not ((FileData(i).isDuplicate Or FileData(j).isDuplicate)) Then
                     Comparison = 0
-                    k = 0
+                    totalSimilarity = 0
                     If checkTimeDiff Then
-                        temp = Math.Abs(FileData(i).TotalSeconds - FileData(j).TotalSeconds)
-                        If temp > val_nudTimeDiff Then
+                        timeDiff = Math.Abs(FileData(i).TotalSeconds - FileData(j).TotalSeconds)
+                        If timeDiff > val_nudTimeDiff Then
                             Continue For
                         Else
                             ' A zero tolerance only lets equal durations through, so they score
@@ -253,11 +253,11 @@ Partial Public Class newMainFrm
                                 ' The score falls linearly from 100 at equal lengths to 0 at the
                                 ' tolerance. For example, a 5 s tolerance and a 2 s difference
                                 ' give (5 - 2) / 5 * 100 = 60.
-                                similarity = CInt(((val_nudTimeDiff - temp) / val_nudTimeDiff) * 100)
+                                similarity = CInt(((val_nudTimeDiff - timeDiff) / val_nudTimeDiff) * 100)
                             Else
                                 similarity = 100
                             End If
-                            k += similarity
+                            totalSimilarity += similarity
                             Comparison += 1
                         End If
                     End If
@@ -266,7 +266,7 @@ Partial Public Class newMainFrm
                         If similarity < val_tbArtist Then
                             Continue For
                         Else
-                            k += similarity
+                            totalSimilarity += similarity
                             Comparison += 1
                         End If
                     End If
@@ -275,7 +275,7 @@ Partial Public Class newMainFrm
                         If similarity < val_tbTitle Then
                             Continue For
                         Else
-                            k += similarity
+                            totalSimilarity += similarity
                             Comparison += 1
                         End If
                     End If
@@ -284,7 +284,7 @@ Partial Public Class newMainFrm
                         If similarity < val_tbAlbumTitle Then
                             Continue For
                         Else
-                            k += similarity
+                            totalSimilarity += similarity
                             Comparison += 1
                         End If
                     End If
@@ -293,22 +293,22 @@ Partial Public Class newMainFrm
                         If similarity < val_tbFileName Then
                             Continue For
                         Else
-                            k += similarity
+                            totalSimilarity += similarity
                             Comparison += 1
                         End If
                     End If
-                    ' k becomes the average score of the enabled criteria. For example, a time
-                    ' score of 60 and an artist score of 80 give k = 140 and Comparison = 2, so 70
-                    ' is shown.
-                    If (Comparison > 0) And (k > 0) Then k = k / Comparison 'Avg. the result
+                    ' totalSimilarity becomes the average score of the enabled criteria. For example,
+                    ' a time score of 60 and an artist score of 80 give totalSimilarity = 140 and
+                    ' Comparison = 2, so 70 is shown.
+                    If (Comparison > 0) And (totalSimilarity > 0) Then totalSimilarity = totalSimilarity / Comparison 'Avg. the result
                     ProgText = "Comparing... " & i & "/" & FileData.Length
                     ' When DupCount is 1 this is the first match for i, so UpdateUI also writes
                     ' file i as the group's header row with "---" as its score.
-                    UpdateUI(FileIndex, DupCount, k, i, j)
+                    UpdateUI(FileIndex, DupCount, totalSimilarity, i, j)
                     FileData(j).isDuplicate = True
                     DupCount += 1
                     Comparison = 0
-                    k = 0
+                    totalSimilarity = 0
                 End If
             Next j
             ' DupCount counts file i plus its matches, so FileIndex moves past the whole group.
