@@ -3,10 +3,6 @@ Option Explicit On
 Partial Public Class newMainFrm
     Inherits System.Windows.Forms.Form
 
-#Region " Declaration of variables "
-
-#End Region
-
     Private Sub AddFolder_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles AddFolder.LinkClicked
         Dim Result As DialogResult
         Result = FolderBrowserDialog1.ShowDialog
